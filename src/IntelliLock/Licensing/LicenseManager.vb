@@ -1,0 +1,7 @@
+Namespace IntelliLock.Licensing
+    Friend Module LicenseManager
+
+        Public Property CurrentLicense As LicenseInfo
+
+    End Module
+End Namespace
