@@ -17,7 +17,7 @@ Namespace OrdVolume
         ''' </summary>
         Public Overrides ReadOnly Property Message() As String
             Get
-                Return YLdPXRucPv178tNSyH.qvLF9sbhk9Ga8MP3WN.rS71CmeoED(&H3290)
+                Return HiddenStrings.GetString(&H3290)
             End Get
         End Property
     End Class
@@ -29,7 +29,7 @@ Namespace OrdVolume
         End Sub
         Public Overrides ReadOnly Property Message() As String
             Get
-                Return YLdPXRucPv178tNSyH.qvLF9sbhk9Ga8MP3WN.rS71CmeoED(13104)
+                Return HiddenStrings.GetString(13104)
             End Get
         End Property
     End Class
@@ -41,7 +41,7 @@ Namespace OrdVolume
         End Sub
         Public Overrides ReadOnly Property Message() As String
             Get
-                Return YLdPXRucPv178tNSyH.qvLF9sbhk9Ga8MP3WN.rS71CmeoED(13286)
+                Return HiddenStrings.GetString(13286)
             End Get
         End Property
     End Class
@@ -53,7 +53,7 @@ Namespace OrdVolume
         End Sub
         Public Overrides ReadOnly Property Message() As String
             Get
-                Return YLdPXRucPv178tNSyH.qvLF9sbhk9Ga8MP3WN.rS71CmeoED(13834)
+                Return HiddenStrings.GetString(13834)
             End Get
         End Property
     End Class
