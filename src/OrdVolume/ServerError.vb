@@ -17,7 +17,7 @@ Namespace OrdVolume
         ''' </summary>
         Public Overrides ReadOnly Property Message() As String
             Get
-                Return HiddenStrings.GetString(&H3290)
+                Return HiddenStrings.GetString(12944)
             End Get
         End Property
     End Class
